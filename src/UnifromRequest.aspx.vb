@@ -165,9 +165,9 @@ Partial Class Laundry_UnifromRequest
             Else
                 txtHRHODSearch.Attributes("placeholder") = "HOD Name"
             End If
-            RunScript("$(txthrhodSearch).val('');")
-            RunScript("$(txthrhodSearch).focus();")
-            RunScript("$(txthrhodSearch).click();")  'highlights the existing value
+            RunScript("$(txtHRHODSearch).val('');")
+            RunScript("$(txtHRHODSearch).focus();")
+            RunScript("$(txtHRHODSearch).click();")  'highlights the existing value
         Catch ex As Exception
             Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
@@ -394,8 +394,9 @@ Partial Class Laundry_UnifromRequest
 
                 Case "ClearRow"
                     'clear all data inside repeater controls
-                    RunScript("$('#rptItemSelection_txtDEPT').val('');$('#rptItemSelection_txtEMP').val('');" & _
-                                "$('#rptItemSelection_txtITEMS').val('');$('#rptItemSelection_txtQTY').val('');", True)
+                    Dim footer As Control = rptItemSelection.Controls(rptItemSelection.Controls.Count - 1)
+                    RunScript("$('#" & footer.FindControl("txtDEPT").ClientID & "').val('');$('#" & footer.FindControl("txtEMP").ClientID & "').val('');" & _
+                                "$('#" & footer.FindControl("txtITEMS").ClientID & "').val('');$('#" & footer.FindControl("txtQTY").ClientID & "').val('');", True)
 
                     Dim t As Repeater = rptItemSelection
                     rptItemSelection.Controls(rptItemSelection.Controls.Count - 1).Controls(0).FindControl("txtDEPT").Focus()

@@ -7,6 +7,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class laundry_unifromrequest_aspx
         Inherits Global.Laundry_UnifromRequest
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
@@ -1773,7 +1774,7 @@ Namespace ASP
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control45))
             ctrl.ID = "updPanel1"
             ctrl.UpdateMode = UpdatePanelUpdateMode.Conditional
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 100%;")
+            ' Mono's UpdatePanel has no IAttributeAccessor and the cast aborts the process: css/LaundryStyle.css gives this style.
             result = ctrl
             Return result
         End Function
@@ -1847,7 +1848,7 @@ Namespace ASP
             UpdatePanel1 = ctrl
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control8))
             ctrl.ID = "UpdatePanel1"
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:100%; box-sizing:border-box")
+            ' Mono's UpdatePanel has no IAttributeAccessor and the cast aborts the process: css/LaundryStyle.css gives this style.
             result = ctrl
             Return result
         End Function
@@ -1998,7 +1999,7 @@ Namespace ASP
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control81))
             ctrl.ID = "UpdatePanel2"
             ctrl.UpdateMode = UpdatePanelUpdateMode.Conditional
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 98%;")
+            ' Mono's UpdatePanel has no IAttributeAccessor and the cast aborts the process: css/LaundryStyle.css gives this style.
             Me.__BuildControl__control82(ctrl.Triggers)
             result = ctrl
             Return result
