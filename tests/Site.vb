@@ -124,10 +124,27 @@ Public Class Site
         Return Regex.Matches(Html, "ShowError\('(\w+)','([^']*)'\)").Select(Function(m) m.Groups(1).Value & ": " & m.Groups(2).Value).ToList()
     End Function
 
-    ''' <summary>The item rows that the page shows: department, employee, item and quantity of each, in order.</summary>
+    ''' <summary>The item rows that the page shows, each as "department code | employee code | item code | quantity".</summary>
     Public Function Rows() As List(Of String)
-        Return Regex.Matches(Html, "id=""rptItemSelection_\w+_LBLDeptName"">([^<]*)</span>[\s\S]*?_LBLempName"">([^<]*)</span>" &
-                             "[\s\S]*?(?:\r?\n\s*)([^<\r\n]+?)\s*<input[^>]*_hidItemName""[\s\S]*?_hidQty"" type=""hidden"" value=""([^""]*)""") _
-                    .Select(Function(m) String.Join(" | ", m.Groups(1).Value, m.Groups(2).Value, m.Groups(3).Value, m.Groups(4).Value)).ToList()
+        Return Regex.Matches(Html, "LBLDeptName_\d+"">([^<]*)</span>[\s\S]*?hidDeptCode[^>]*value=""([^""]*)""[\s\S]*?LBLempName_\d+"">([^<]*)</span>" &
+                             "[\s\S]*?hidEmpCode[^>]*value=""([^""]*)""[\s\S]*?hidItemName[^>]*value=""([^""]*)""[\s\S]*?hidItemCode[^>]*value=""([^""]*)""" &
+                             "[\s\S]*?hidQty[^>]*value=""([^""]*)""") _
+            .Select(Function(m) $"{m.Groups(1).Value} {m.Groups(2).Value} | {m.Groups(3).Value} {m.Groups(4).Value} | {m.Groups(5).Value} {m.Groups(6).Value} | {m.Groups(7).Value}").ToList()
+    End Function
+
+    ''' <summary>The search grid's rows, each as its cells' texts joined by " | " (the button cells left out).</summary>
+    Public Function GridRows() As List(Of String)
+        Return GridRowTags().Select(Function(row) String.Join(" | ", Regex.Matches(row, "<td[^>]*>([^<]*)</td>").Select(Function(c) WebUtility.HtmlDecode(c.Groups(1).Value).Trim()))).ToList()
+    End Function
+
+    ''' <summary>The name of a button (btnIssue, imgEdit) in the grid's row of request docNo.</summary>
+    Public Function GridButton(ByVal docNo As Integer, ByVal button As String) As String
+        Dim row As String = GridRowTags().First(Function(r) Regex.IsMatch(r, "^<tr[^>]*>\s*<td[^>]*>" & docNo & "</td>"))
+        Return Regex.Match(row, "name=""([^""]*\$" & button & ")""").Groups(1).Value
+    End Function
+
+    Private Function GridRowTags() As IEnumerable(Of String)
+        Dim body As String = Regex.Match(Html, "id=""grdList""[\s\S]*?<tbody>([\s\S]*?)</tbody>").Groups(1).Value
+        Return Regex.Matches(body, "<tr[\s\S]*?</tr>").Select(Function(m) m.Value)
     End Function
 End Class
