@@ -125,6 +125,7 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' </summary>
         Public Function SaveLLuniformRequestHRHOD(ByVal header As LLuniformRequestHRHODhdrDto) As Object
             Using con As NpgsqlConnection = OpenConnection(), tran As NpgsqlTransaction = con.BeginTransaction()
+                ' The page doubles each quote of the remarks for SQL text; as a parameter they are stored as typed.
                 Dim values() As Object = {"serial", header.SerialNo, "refNo", header.ReferenceNo,
                                           "refDate", header.ReferenceDate,
                                           "type", header.WhetherHRorHOD, "by", header.UsercodeHRorHOD,
