@@ -486,6 +486,7 @@ Partial Class Laundry_UnifromRequest
             Dim objLaundry As New LaundryBLL
             txtDate.Value = ""
             RDBHR.Checked = True
+            RDBHOD.Checked = False
             txtHRHOD.Value = ""
             txtRemarks.Value = ""
 
@@ -519,6 +520,7 @@ Partial Class Laundry_UnifromRequest
             txtdocSearchNo.Value = ""
             txtHRHODSearch.Value = ""
             RDBhrSearch.Checked = True
+            RDBhodSearch.Checked = False
             txtHRHODSearch.Attributes("placeholder") = "HR Name"
             fillGrid()
             txtDateSearch.Focus()

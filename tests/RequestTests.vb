@@ -171,8 +171,10 @@ Public Class RequestTests
 
     <Fact>
     Public Sub CancelClearsTheForm()
-        Dim site As Site = AddRow(NewRequest().SetField("txtRemarks", "to go"), "Joseph Thomas", "E004", "Shirt", "U01", "2").PostBackFrom("cmdCancel")
+        Dim site As Site = NewRequest().SetField("txtRemarks", "to go").SetField("HRHOD", "RDBHOD").PostBackFrom("RDBHOD")
+        AddRow(site, "Joseph Thomas", "E004", "Shirt", "U01", "2").PostBackFrom("cmdCancel")
         Assert.Empty(site.Rows())
+        Assert.Equal({"checked", "", "HR Name"}, {site.Attribute("RDBHR", "checked"), site.Attribute("RDBHOD", "checked"), site.Text("LBLhrHod")})
         Assert.Equal({"", "", ""}, {site.Field("txtDate"), site.Field("txtHRHOD"), site.Field("txtRemarks")})
         Assert.Contains("forFocusingCursor();", site.Html)
     End Sub

@@ -54,6 +54,10 @@ Public Class SearchTests
         Assert.Equal("HOD Name", site.Attribute("txtHRHODSearch", "placeholder"))
         site.SetField("NSD", "RDBhrSearch").PostBackFrom("RDBhrSearch")
         Assert.Equal("HR Name", site.Attribute("txtHRHODSearch", "placeholder"))
+
+        site.SetField("NSD", "RDBhodSearch").PostBackFrom("RDBhodSearch").Click("btnClose").PostBackFrom("cmdSearch")
+        Assert.Equal({"checked", "", "HR Name"}, {site.Attribute("RDBhrSearch", "checked"), site.Attribute("RDBhodSearch", "checked"),
+                                                  site.Attribute("txtHRHODSearch", "placeholder")})
     End Sub
 
     <Fact>
