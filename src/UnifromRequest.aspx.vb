@@ -397,6 +397,7 @@ Partial Class Laundry_UnifromRequest
                     Dim footer As Control = rptItemSelection.Controls(rptItemSelection.Controls.Count - 1)
                     RunScript("$('#" & footer.FindControl("txtDEPT").ClientID & "').val('');$('#" & footer.FindControl("txtEMP").ClientID & "').val('');" & _
                                 "$('#" & footer.FindControl("txtITEMS").ClientID & "').val('');$('#" & footer.FindControl("txtQTY").ClientID & "').val('');", True)
+                    hdnMode.Value = "" 'the cleared row is a new item, not the row that EditRow loaded
 
                     Dim t As Repeater = rptItemSelection
                     rptItemSelection.Controls(rptItemSelection.Controls.Count - 1).Controls(0).FindControl("txtDEPT").Focus()
@@ -717,6 +718,7 @@ Partial Class Laundry_UnifromRequest
 
                 Dim cmdArgs As New RepeaterCommandEventArgs(rptItemSelection.Controls(rptItemSelection.Controls.Count - 1), imgb, args)
                 rptItemSelection_ItemCommand(imgb, cmdArgs)
+                If ViewState("Added") <> "Y" Then Exit Sub 'AddRow refused the pending item and said why
 
             End If
 

@@ -100,6 +100,11 @@ Public Class RequestTests
 
         site.SetField(footer & "txtQTY", "5").ClickImage(footer & "imgAdd")
         Assert.Equal({"Housekeeping D02 | Joseph Thomas E004 | Shirt U01 | 5", "Housekeeping D02 | Priya Das E005 | Cap U05 | 1"}, site.Rows())
+
+        ' Edit, then Clear (its script empties the boxes): the next item is added, not written over the edited row.
+        AddRow(site.ClickImage("rptItemSelection$ctl01$imgEdit").ClickImage(footer & "imgClear"), "Priya Das", "E005", "Apron", "U03", "2")
+        Assert.Equal({"Housekeeping D02 | Joseph Thomas E004 | Shirt U01 | 5", "Housekeeping D02 | Priya Das E005 | Cap U05 | 1",
+                      "Housekeeping D02 | Priya Das E005 | Apron U03 | 2"}, site.Rows())
     End Sub
 
     <Fact>
@@ -133,6 +138,11 @@ Public Class RequestTests
         Dim site As Site = New Site().Open().Click("cmdSave")
         Assert.Equal({"Warning: Issue/Receipt Date cannot be blank", "Warning: HR/HOD(Requisitioner) name cannot be blank",
                       "Warning: Cannot be proceed since items not included"}, site.Messages())
+        Assert.Empty(Db.Rows("SELECT * FROM LL_UNIFORM_REQUEST_HDR"))
+
+        ' An entry row that Add refuses stops the save.
+        site = AddRow(NewRequest(), "Joseph Thomas", "E004", "Shirt", "U01", "2").Entry("Housekeeping", "D02", "Priya Das", "E005", "Cap", "U05", "0").Click("cmdSave")
+        Assert.Equal({"Warning: Quantity should not be zero"}, site.Messages())
         Assert.Empty(Db.Rows("SELECT * FROM LL_UNIFORM_REQUEST_HDR"))
     End Sub
 
