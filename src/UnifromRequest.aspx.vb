@@ -64,8 +64,7 @@ Partial Class Laundry_UnifromRequest
         Try
             Dim objLaundry As New LaundryBLL
 
-            Dim status As Boolean
-            status = FillRepeater()
+            FillRepeater()
 
             TXTdocNo.Value = objLaundry.GetNextDocNoUnfrmRqstHRHOD(5)
             tdDoc.Visible = False
@@ -229,7 +228,6 @@ Partial Class Laundry_UnifromRequest
             Dim dtItem As New DataTable
             Dim dr As DataRow
             Dim Slno As Integer = 0
-            Dim curSLNo As Integer = 0
             Dim blnBaseControlsDisabled As Boolean = False
             dtItem.Columns.Add("SlNo")
             dtItem.Columns.Add("DeptCode")
@@ -297,8 +295,6 @@ Partial Class Laundry_UnifromRequest
                         dr("RemoveMode") = CType(r.Items(Col).FindControl("hidRemove"), HtmlInputHidden).Value
                         dr("SaveMode") = CType(r.Items(Col).FindControl("hidSaved"), HtmlInputHidden).Value
 
-                        curSLNo = CType(dr("SLno"), Integer)
-
                         dtItem.Rows.Add(dr)
                     Next
                     r = Nothing
@@ -332,8 +328,6 @@ Partial Class Laundry_UnifromRequest
                     dr("ItemCode") = CType(z.FindControl("txtITEMhideList"), HtmlInputHidden).Value
                     dr("ItemName") = CType(z.FindControl("txtITEMS"), TextBox).Text
                     dr("Qty") = Val(CType(z.FindControl("txtQTY"), TextBox).Text)
-
-                    curSLNo = CType(dr("SLno"), Integer)
 
                     If dtItem.Select("EmpCode='" & CType(z.FindControl("txtEMPhideList"), HtmlInputHidden).Value & "' and " & _
                                     "(DeptCode='" & CType(z.FindControl("txtDEPThideList"), HtmlInputHidden).Value & "' and " & _
@@ -387,10 +381,8 @@ Partial Class Laundry_UnifromRequest
                     rptItemSelection.DataBind()
 
                     'focus at last row
-                    Dim t As Repeater = rptItemSelection
                     rptItemSelection.Controls(rptItemSelection.Controls.Count - 1).Controls(0).FindControl("txtDEPT").Focus()
                     RunScript("$('#rptItemSelection_txtDEPT').click();")
-                    t = Nothing
 
                 Case "ClearRow"
                     'clear all data inside repeater controls
@@ -399,14 +391,11 @@ Partial Class Laundry_UnifromRequest
                                 "$('#" & footer.FindControl("txtITEMS").ClientID & "').val('');$('#" & footer.FindControl("txtQTY").ClientID & "').val('');", True)
                     hdnMode.Value = "" 'the cleared row is a new item, not the row that EditRow loaded
 
-                    Dim t As Repeater = rptItemSelection
                     rptItemSelection.Controls(rptItemSelection.Controls.Count - 1).Controls(0).FindControl("txtDEPT").Focus()
                     RunScript("$('#rptItemSelection_txtDEPT').click();")
-                    t = Nothing
 
                 Case "EditRow"
                     hdnMode.Value = "E"
-                    Dim bll As New LaundryBLL
                     Dim r As Repeater = rptItemSelection
                     dtItem.Clear()
                     'load row to footer
@@ -452,12 +441,8 @@ Partial Class Laundry_UnifromRequest
 
                     r = Nothing
 
-                    Dim z As Repeater = rptItemSelection
                     rptItemSelection.Controls(rptItemSelection.Controls.Count - 1).Controls(0).FindControl("txtDEPT").Focus()
                     RunScript("$('#rptItemSelection_txtDEPT').click();")
-
-
-                    z = Nothing
 
                     If blnBaseControlsDisabled Then
                         setBaseControlsDisabled()
@@ -484,7 +469,6 @@ Partial Class Laundry_UnifromRequest
     End Sub
     Sub clear()
         Try
-            Dim objLaundry As New LaundryBLL
             txtDate.Value = ""
             RDBHR.Checked = True
             RDBHOD.Checked = False
@@ -734,7 +718,6 @@ Partial Class Laundry_UnifromRequest
 
             Dim objLaundry As New LaundryBLL
             Dim _genFun As New GenFunction
-            Dim dtHdr As New DataTable
 
             'saving to variable
             Dim ReferenceDate As Date
