@@ -42,7 +42,6 @@ Partial Class Laundry_UnifromRequest
             SearchROW.Visible = False
             SearchROWcontent.Visible = False
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -56,7 +55,6 @@ Partial Class Laundry_UnifromRequest
             SearchROW.Visible = True
             SearchROWcontent.Visible = True
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -81,7 +79,6 @@ Partial Class Laundry_UnifromRequest
             End If
 
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -98,7 +95,6 @@ Partial Class Laundry_UnifromRequest
             Session.Item("statusBaseControl") = "disabled"
 
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -115,7 +111,6 @@ Partial Class Laundry_UnifromRequest
             Session.Item("statusBaseControl") = "" 'base control enabled
 
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -133,7 +128,6 @@ Partial Class Laundry_UnifromRequest
                 inittxtHRHOD()
             End If
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -153,7 +147,6 @@ Partial Class Laundry_UnifromRequest
             RunScript("$(txtHRHOD).focus();")
             RunScript("$(txtHRHOD).click();")  'highlights the existing value
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -168,7 +161,6 @@ Partial Class Laundry_UnifromRequest
             RunScript("$(txtHRHODSearch).focus();")
             RunScript("$(txtHRHODSearch).click();")  'highlights the existing value
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -179,7 +171,6 @@ Partial Class Laundry_UnifromRequest
                 inittxtHRHOD()
             End If
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -189,7 +180,6 @@ Partial Class Laundry_UnifromRequest
                 inittxtHRHODsearch()
             End If
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -200,7 +190,6 @@ Partial Class Laundry_UnifromRequest
                 inittxtHRHODsearch()
             End If
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -218,7 +207,6 @@ Partial Class Laundry_UnifromRequest
             rptItemSelection.DataBind()
             Return True
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Function
@@ -453,7 +441,6 @@ Partial Class Laundry_UnifromRequest
 
         Catch ex As Exception
             RunScript("ShowError('Warning','" & System.Web.HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -463,7 +450,6 @@ Partial Class Laundry_UnifromRequest
             clear()
             RunScript("forFocusingCursor();")
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -483,7 +469,6 @@ Partial Class Laundry_UnifromRequest
             setBaseControlsEnabled()
            
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -492,7 +477,6 @@ Partial Class Laundry_UnifromRequest
         Try
             RunScript("window.parent.$('#CallingPageDiv').dialog('close');")
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -510,7 +494,6 @@ Partial Class Laundry_UnifromRequest
             fillGrid()
             txtDateSearch.Focus()
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -518,7 +501,6 @@ Partial Class Laundry_UnifromRequest
         Try
             Dim objLaundry As New LaundryBLL
             Dim dt As New DataTable
-            Dim _genFun As New GenFunction
             Dim refDate, reqDate As Date
             Dim RequestedBYTpe As String = ""
             Dim requestedBY As String = ""
@@ -559,7 +541,6 @@ Partial Class Laundry_UnifromRequest
 
         Catch ex As Exception
             RunScript("ShowError('Error','" & System.Web.HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -574,7 +555,6 @@ Partial Class Laundry_UnifromRequest
             RDBhrSearch.Checked = True
             fillGrid()
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -584,7 +564,6 @@ Partial Class Laundry_UnifromRequest
             grdList.PageIndex = e.NewPageIndex
             fillGrid()
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -607,7 +586,6 @@ Partial Class Laundry_UnifromRequest
                 Response.Redirect("UnifromIssue.aspx?" + "MenuName=" + "Uniform Issue" + "&Nsubmenuid=" + "LLtra003" + "&Code=" + "-1" + "&Module=" + "LD" + "&DocNo=" & e.CommandArgument & "")
             End If
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -680,7 +658,6 @@ Partial Class Laundry_UnifromRequest
 
             DataEntryVisible()
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -688,7 +665,6 @@ Partial Class Laundry_UnifromRequest
         Try
             fillGrid()
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -717,7 +693,6 @@ Partial Class Laundry_UnifromRequest
             LLunifrmRqstHRHODdtlList = New List(Of LLuniformRequestHRHODdtlDto)
 
             Dim objLaundry As New LaundryBLL
-            Dim _genFun As New GenFunction
 
             'saving to variable
             Dim ReferenceDate As Date
@@ -783,7 +758,6 @@ Partial Class Laundry_UnifromRequest
 
         Catch ex As Exception
             RunScript("ShowError('Error','" & System.Web.HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         Finally
             RunScript("$('#cmdSave').removeAttr('disabled');")
@@ -811,7 +785,6 @@ Partial Class Laundry_UnifromRequest
 
             Return blnError
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Function
@@ -832,7 +805,6 @@ Partial Class Laundry_UnifromRequest
 
             End If
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
