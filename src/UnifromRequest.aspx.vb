@@ -268,20 +268,20 @@ Partial Class Laundry_UnifromRequest
 
                     Dim r As Repeater = rptItemSelection
                     dtItem.Clear()
-                    For Col As Integer = 0 To rptItemSelection.Items.Count - 1
+                    For i As Integer = 0 To rptItemSelection.Items.Count - 1
                         dr = dtItem.NewRow
                         Slno = Slno + 1
                         dr("SLno") = Slno
-                        dr("DeptCode") = CType(r.Items(Col).FindControl("hidDeptCode"), HtmlInputHidden).Value
-                        dr("DeptName") = CType(r.Items(Col).FindControl("hidDeptName"), HtmlInputHidden).Value
-                        dr("EmpCode") = CType(r.Items(Col).FindControl("hidEmpCode"), HtmlInputHidden).Value
-                        dr("EmpName") = CType(r.Items(Col).FindControl("hidEmpName"), HtmlInputHidden).Value
-                        dr("ItemCode") = CType(r.Items(Col).FindControl("hidItemCode"), HtmlInputHidden).Value
-                        dr("ItemName") = CType(r.Items(Col).FindControl("hidItemName"), HtmlInputHidden).Value
-                        dr("Qty") = Val(CType(r.Items(Col).FindControl("hidQty"), HtmlInputHidden).Value)
-                        dr("EditMode") = CType(r.Items(Col).FindControl("hidEdit"), HtmlInputHidden).Value
-                        dr("RemoveMode") = CType(r.Items(Col).FindControl("hidRemove"), HtmlInputHidden).Value
-                        dr("SaveMode") = CType(r.Items(Col).FindControl("hidSaved"), HtmlInputHidden).Value
+                        dr("DeptCode") = CType(r.Items(i).FindControl("hidDeptCode"), HtmlInputHidden).Value
+                        dr("DeptName") = CType(r.Items(i).FindControl("hidDeptName"), HtmlInputHidden).Value
+                        dr("EmpCode") = CType(r.Items(i).FindControl("hidEmpCode"), HtmlInputHidden).Value
+                        dr("EmpName") = CType(r.Items(i).FindControl("hidEmpName"), HtmlInputHidden).Value
+                        dr("ItemCode") = CType(r.Items(i).FindControl("hidItemCode"), HtmlInputHidden).Value
+                        dr("ItemName") = CType(r.Items(i).FindControl("hidItemName"), HtmlInputHidden).Value
+                        dr("Qty") = Val(CType(r.Items(i).FindControl("hidQty"), HtmlInputHidden).Value)
+                        dr("EditMode") = CType(r.Items(i).FindControl("hidEdit"), HtmlInputHidden).Value
+                        dr("RemoveMode") = CType(r.Items(i).FindControl("hidRemove"), HtmlInputHidden).Value
+                        dr("SaveMode") = CType(r.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value
 
                         dtItem.Rows.Add(dr)
                     Next
@@ -336,28 +336,28 @@ Partial Class Laundry_UnifromRequest
                 Case "DeleteRow"
                     Dim r As Repeater = rptItemSelection
                     dtItem.Clear()
-                    For Col As Integer = 0 To rptItemSelection.Items.Count - 1
-                        If e.CommandArgument <> CType(r.Items(Col).FindControl("hidSLno"), HtmlInputHidden).Value _
-                            Or CType(r.Items(Col).FindControl("hidSaved"), HtmlInputHidden).Value = 1 Then
+                    For i As Integer = 0 To rptItemSelection.Items.Count - 1
+                        If e.CommandArgument <> CType(r.Items(i).FindControl("hidSLno"), HtmlInputHidden).Value _
+                            Or CType(r.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value = 1 Then
 
                             dr = dtItem.NewRow
                             Slno = Slno + 1
                             dr("SLno") = Slno
-                            dr("DeptCode") = CType(r.Items(Col).FindControl("hidDeptCode"), HtmlInputHidden).Value
-                            dr("DeptName") = CType(r.Items(Col).FindControl("hidDeptName"), HtmlInputHidden).Value
-                            dr("EmpCode") = CType(r.Items(Col).FindControl("hidEmpCode"), HtmlInputHidden).Value
-                            dr("EmpName") = CType(r.Items(Col).FindControl("hidEmpName"), HtmlInputHidden).Value
-                            dr("ItemCode") = CType(r.Items(Col).FindControl("hidItemCode"), HtmlInputHidden).Value
-                            dr("ItemName") = CType(r.Items(Col).FindControl("hidItemName"), HtmlInputHidden).Value
-                            dr("Qty") = Val(CType(r.Items(Col).FindControl("hidQty"), HtmlInputHidden).Value)
-                            dr("EditMode") = CType(r.Items(Col).FindControl("hidEdit"), HtmlInputHidden).Value
-                            dr("SaveMode") = CType(r.Items(Col).FindControl("hidSaved"), HtmlInputHidden).Value
+                            dr("DeptCode") = CType(r.Items(i).FindControl("hidDeptCode"), HtmlInputHidden).Value
+                            dr("DeptName") = CType(r.Items(i).FindControl("hidDeptName"), HtmlInputHidden).Value
+                            dr("EmpCode") = CType(r.Items(i).FindControl("hidEmpCode"), HtmlInputHidden).Value
+                            dr("EmpName") = CType(r.Items(i).FindControl("hidEmpName"), HtmlInputHidden).Value
+                            dr("ItemCode") = CType(r.Items(i).FindControl("hidItemCode"), HtmlInputHidden).Value
+                            dr("ItemName") = CType(r.Items(i).FindControl("hidItemName"), HtmlInputHidden).Value
+                            dr("Qty") = Val(CType(r.Items(i).FindControl("hidQty"), HtmlInputHidden).Value)
+                            dr("EditMode") = CType(r.Items(i).FindControl("hidEdit"), HtmlInputHidden).Value
+                            dr("SaveMode") = CType(r.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value
 
-                            If e.CommandArgument = CType(r.Items(Col).FindControl("hidSLno"), HtmlInputHidden).Value _
-                               And CType(r.Items(Col).FindControl("hidSaved"), HtmlInputHidden).Value = 1 Then
+                            If e.CommandArgument = CType(r.Items(i).FindControl("hidSLno"), HtmlInputHidden).Value _
+                               And CType(r.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value = 1 Then
                                 dr("RemoveMode") = 1
                             Else
-                                dr("RemoveMode") = CType(r.Items(Col).FindControl("hidRemove"), HtmlInputHidden).Value
+                                dr("RemoveMode") = CType(r.Items(i).FindControl("hidRemove"), HtmlInputHidden).Value
                             End If
 
                             dtItem.Rows.Add(dr)
@@ -387,9 +387,9 @@ Partial Class Laundry_UnifromRequest
                     Dim r As Repeater = rptItemSelection
                     dtItem.Clear()
                     'load row to footer
-                    For Col As Integer = 0 To rptItemSelection.Items.Count - 1
+                    For i As Integer = 0 To rptItemSelection.Items.Count - 1
 
-                        If e.CommandArgument = CType(r.Items(Col).FindControl("hidSLno"), HtmlInputHidden).Value Then
+                        If e.CommandArgument = CType(r.Items(i).FindControl("hidSLno"), HtmlInputHidden).Value Then
 
                             Dim x As Control = rptItemSelection.Controls(rptItemSelection.Controls.Count - 1).Controls(0)
 
@@ -398,29 +398,29 @@ Partial Class Laundry_UnifromRequest
                                     "ItemCode='" & CType(x.FindControl("txtITEMhideList"), HtmlInputHidden).Value & "')").Count = 0 Then
 
 
-                                CType(x.FindControl("txtDEPTactiveList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(Col).FindControl("hidDeptName"), HtmlInputHidden).Value
+                                CType(x.FindControl("txtDEPTactiveList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(i).FindControl("hidDeptName"), HtmlInputHidden).Value
 
-                                CType(x.FindControl("txtDEPT"), TextBox).Text = CType(rptItemSelection.Items(Col).FindControl("hidDeptName"), HtmlInputHidden).Value
+                                CType(x.FindControl("txtDEPT"), TextBox).Text = CType(rptItemSelection.Items(i).FindControl("hidDeptName"), HtmlInputHidden).Value
 
-                                CType(x.FindControl("txtDEPThideList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(Col).FindControl("hidDeptCode"), HtmlInputHidden).Value
-
-
-                                CType(x.FindControl("txtEMPactiveList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(Col).FindControl("hidEmpName"), HtmlInputHidden).Value
-
-                                CType(x.FindControl("txtEMP"), TextBox).Text = CType(rptItemSelection.Items(Col).FindControl("hidEmpName"), HtmlInputHidden).Value
-
-                                CType(x.FindControl("txtEMPhideList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(Col).FindControl("hidEmpCode"), HtmlInputHidden).Value
+                                CType(x.FindControl("txtDEPThideList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(i).FindControl("hidDeptCode"), HtmlInputHidden).Value
 
 
-                                CType(x.FindControl("txtITEMactiveList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(Col).FindControl("hidItemName"), HtmlInputHidden).Value
+                                CType(x.FindControl("txtEMPactiveList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(i).FindControl("hidEmpName"), HtmlInputHidden).Value
 
-                                CType(x.FindControl("txtITEMS"), TextBox).Text = CType(rptItemSelection.Items(Col).FindControl("hidItemName"), HtmlInputHidden).Value
+                                CType(x.FindControl("txtEMP"), TextBox).Text = CType(rptItemSelection.Items(i).FindControl("hidEmpName"), HtmlInputHidden).Value
 
-                                CType(x.FindControl("txtITEMhideList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(Col).FindControl("hidItemCode"), HtmlInputHidden).Value
+                                CType(x.FindControl("txtEMPhideList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(i).FindControl("hidEmpCode"), HtmlInputHidden).Value
 
 
-                                CType(x.FindControl("txtQTY"), TextBox).Text = CType(rptItemSelection.Items(Col).FindControl("hidQty"), HtmlInputHidden).Value
-                                CType(x.FindControl("hidFootItemSlno"), HtmlInputHidden).Value = CType(rptItemSelection.Items(Col).FindControl("hidSLno"), HtmlInputHidden).Value
+                                CType(x.FindControl("txtITEMactiveList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(i).FindControl("hidItemName"), HtmlInputHidden).Value
+
+                                CType(x.FindControl("txtITEMS"), TextBox).Text = CType(rptItemSelection.Items(i).FindControl("hidItemName"), HtmlInputHidden).Value
+
+                                CType(x.FindControl("txtITEMhideList"), HtmlInputHidden).Value = CType(rptItemSelection.Items(i).FindControl("hidItemCode"), HtmlInputHidden).Value
+
+
+                                CType(x.FindControl("txtQTY"), TextBox).Text = CType(rptItemSelection.Items(i).FindControl("hidQty"), HtmlInputHidden).Value
+                                CType(x.FindControl("hidFootItemSlno"), HtmlInputHidden).Value = CType(rptItemSelection.Items(i).FindControl("hidSLno"), HtmlInputHidden).Value
                             End If
 
                             x = Nothing
@@ -638,19 +638,19 @@ Partial Class Laundry_UnifromRequest
                 Dim DeptCode As String
 
                 With rptItemSelection
-                    For Col As Integer = 0 To .Items.Count - 1
+                    For i As Integer = 0 To .Items.Count - 1
 
-                        empCode = CType(.Items(Col).FindControl("hidEmpCode"), HtmlInputHidden).Value
-                        CType(.Items(Col).FindControl("hidEmpName"), HtmlInputHidden).Value = objLaundry.GetEmpNameVIAempCode(empCode)
+                        empCode = CType(.Items(i).FindControl("hidEmpCode"), HtmlInputHidden).Value
+                        CType(.Items(i).FindControl("hidEmpName"), HtmlInputHidden).Value = objLaundry.GetEmpNameVIAempCode(empCode)
 
-                        CType(.Items(Col).FindControl("LBLempName"), Label).Text = CType(.Items(Col).FindControl("hidEmpName"), HtmlInputHidden).Value
+                        CType(.Items(i).FindControl("LBLempName"), Label).Text = CType(.Items(i).FindControl("hidEmpName"), HtmlInputHidden).Value
 
-                        DeptCode = CType(.Items(Col).FindControl("hidDeptCode"), HtmlInputHidden).Value
-                        CType(.Items(Col).FindControl("hidDeptName"), HtmlInputHidden).Value = objLaundry.GetDeptNameVIAdeptCode(DeptCode)
+                        DeptCode = CType(.Items(i).FindControl("hidDeptCode"), HtmlInputHidden).Value
+                        CType(.Items(i).FindControl("hidDeptName"), HtmlInputHidden).Value = objLaundry.GetDeptNameVIAdeptCode(DeptCode)
 
-                        CType(.Items(Col).FindControl("LBLDeptName"), Label).Text = CType(.Items(Col).FindControl("hidDeptName"), HtmlInputHidden).Value
+                        CType(.Items(i).FindControl("LBLDeptName"), Label).Text = CType(.Items(i).FindControl("hidDeptName"), HtmlInputHidden).Value
 
-                        CType(.Items(Col).FindControl("hidEdit"), HtmlInputHidden).Value = 1
+                        CType(.Items(i).FindControl("hidEdit"), HtmlInputHidden).Value = 1
 
                     Next
                 End With
@@ -716,17 +716,17 @@ Partial Class Laundry_UnifromRequest
 
             With rptItemSelection
 
-                For Col As Integer = 0 To .Items.Count - 1
+                For i As Integer = 0 To .Items.Count - 1
                     LLunifrmRqstHRHODdtl = New LLuniformRequestHRHODdtlDto
                     LLunifrmRqstHRHODdtl.SerialNoFRMhdr = LLunifrmRqstHRHODhdr.SerialNo
-                    LLunifrmRqstHRHODdtl.ListOrderSerial = CType(.Items(Col).FindControl("hidSLno"), HtmlInputHidden).Value
-                    LLunifrmRqstHRHODdtl.DepartmentCode = CType(.Items(Col).FindControl("hidDeptCode"), HtmlInputHidden).Value
-                    LLunifrmRqstHRHODdtl.EmployeeCode = CType(.Items(Col).FindControl("hidEmpCode"), HtmlInputHidden).Value
-                    LLunifrmRqstHRHODdtl.ItemCode = CType(.Items(Col).FindControl("hidItemCode"), HtmlInputHidden).Value
-                    LLunifrmRqstHRHODdtl.Qty = CType(.Items(Col).FindControl("hidQty"), HtmlInputHidden).Value
+                    LLunifrmRqstHRHODdtl.ListOrderSerial = CType(.Items(i).FindControl("hidSLno"), HtmlInputHidden).Value
+                    LLunifrmRqstHRHODdtl.DepartmentCode = CType(.Items(i).FindControl("hidDeptCode"), HtmlInputHidden).Value
+                    LLunifrmRqstHRHODdtl.EmployeeCode = CType(.Items(i).FindControl("hidEmpCode"), HtmlInputHidden).Value
+                    LLunifrmRqstHRHODdtl.ItemCode = CType(.Items(i).FindControl("hidItemCode"), HtmlInputHidden).Value
+                    LLunifrmRqstHRHODdtl.Qty = CType(.Items(i).FindControl("hidQty"), HtmlInputHidden).Value
 
-                    LLunifrmRqstHRHODdtl.EditMode = IIf(CType(.Items(Col).FindControl("hidEdit"), HtmlInputHidden).Value = 1, True, False)
-                    LLunifrmRqstHRHODdtl.RemoveMode = IIf(CType(.Items(Col).FindControl("hidRemove"), HtmlInputHidden).Value = 1, True, False)
+                    LLunifrmRqstHRHODdtl.EditMode = IIf(CType(.Items(i).FindControl("hidEdit"), HtmlInputHidden).Value = 1, True, False)
+                    LLunifrmRqstHRHODdtl.RemoveMode = IIf(CType(.Items(i).FindControl("hidRemove"), HtmlInputHidden).Value = 1, True, False)
                     LLunifrmRqstHRHODdtlList.Add(LLunifrmRqstHRHODdtl)
                 Next
 
