@@ -502,7 +502,7 @@ Partial Class Laundry_UnifromRequest
             Dim objLaundry As New LaundryBLL
             Dim dt As New DataTable
             Dim refDate, reqDate As Date
-            Dim RequestedBYTpe As String = ""
+            Dim requestedByType As String = ""
             Dim requestedBY As String = ""
 
             'Check if the entered date is valid
@@ -514,17 +514,17 @@ Partial Class Laundry_UnifromRequest
             End If
             If txtHRHODSearch.Value <> "" Then
                 If RDBhrSearch.Checked = True Then
-                    RequestedBYTpe = "HR"
+                    requestedByType = "HR"
                     requestedBY = txtHRHODSearch.Value
                 Else
-                    RequestedBYTpe = "HOD"
+                    requestedByType = "HOD"
                     requestedBY = txtHRHODSearch.Value
 
                 End If
             End If
 
             dt = objLaundry.GetSearchGridUniformRequestHRHOD(refDate, reqDate, _
-                                                             RequestedBYTpe, requestedBY, Val(txtdocSearchNo.Value))
+                                                             requestedByType, requestedBY, Val(txtdocSearchNo.Value))
 
             If dt.Rows.Count > 0 Then
                 Me.grdList.DataSource = dt
